@@ -58,9 +58,11 @@ Public Class frmMain
         If txtURL.Text = "" Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             Me.lstURL.Items.Add(txtURL.Text)
-            ' Undoes the growth from the Add button or menu by the same amount.
-            Me.Height -= txtURL.Height + 10
-            lstURL.Top -= txtURL.Height + 10
+            ' Undoes the growth from the Add button or menu by the same amount, if the list was pushed down.
+            If lstURL.Top > txtURL.Top Then
+                Me.Height -= txtURL.Height + 10
+                lstURL.Top -= txtURL.Height + 10
+            End If
             txtURL.Clear()
         End If
     End Sub

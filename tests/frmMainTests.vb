@@ -69,6 +69,10 @@ Public Class frmMainTests
         Assert.Equal(New Object() {"http://127.0.0.1/a.zip"}, main.lstURL.Items.Cast(Of Object)().ToArray())
         Assert.Equal(height, main.Height)
         Assert.Equal("", main.txtURL.Text)
+        ' Enter again, with the box not shown, adds without shrinking the form.
+        main.txtURL.Text = "http://127.0.0.1/b.zip"
+        PressEnter()
+        Assert.Equal(height, main.Height)
     End Sub
 
     <Fact>
