@@ -189,7 +189,7 @@ Partial Class frmMain
         'frmMain
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.BackColor = System.Drawing.Color.FromArgb(CType(224, Byte), CType(224, Byte), CType(224, Byte))
+        Me.BackColor = System.Drawing.Color.FromArgb(224, 224, 224)
         Me.ClientSize = New System.Drawing.Size(361, 196)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.ToolBar1, Me.lstURL, Me.lblFilename, Me.txtURL, Me.txtURLhold})
         Me.ForeColor = System.Drawing.Color.Black
